@@ -348,6 +348,11 @@ Public Class frm_Incidencias
         Next
         frRangoFechas.Visible = False
     End Sub
+    Private Sub Label24_Click(sender As Object, e As EventArgs) Handles Label24.Click
+        ' Shows the date panel again, so that the user can choose the range to list.
+        frRangoFechas.Visible = True
+        frRangoFechas.BringToFront()
+    End Sub
     Private Sub grid_Incidencias_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_Incidencias.CellClick
         ' RowIndex -1 is the header row, so clicks on headers are ignored.
         If e.RowIndex > -1 Then mostrarDetalle(e.RowIndex)
@@ -393,6 +398,12 @@ Public Class frm_Incidencias
 
         txtObservacion.Text = grid_Incidencias.Rows(fila).Cells(My.Resources.str4095).Value.ToString
     End Sub
+    ''' <summary>
+    ''' The description of the incident in the given grid row.
+    ''' </summary>
+    Public Function ConstruccionIncidencia(fila As Integer) As String
+        Return grid_Incidencias.Rows(fila).Cells(Descripcion.Index).Value.ToString
+    End Function
     Private Function comprobarCampoNull(ce As String) As String
         Dim cad As String
         Dim rst As DataTableReader

@@ -1,0 +1,22 @@
+' Translates the texts of a form into the language chosen in the configuration.
+Imports System.Data.OleDb
+Namespace Utilidades
+    Public Class Idiomas
+        Public Sub TraducirFormulario(conexion As OleDbConnection, formulario As Form)
+            Dim conexionBD As New ConexionBD(conexion)
+            Dim idioma As DataTableReader = conexionBD.ConsultaBD_DataTableReader("SELECT idioma FROM configuracion")
+            If Not idioma.Read OrElse IsDBNull(idioma("idioma")) Then Exit Sub
+            Dim comando As New OleDbCommand("SELECT control, texto FROM traducciones WHERE idioma = ? AND formulario = ?", conexion)
+            comando.Parameters.AddWithValue("idioma", idioma("idioma"))
+            comando.Parameters.AddWithValue("formulario", formulario.Name)
+            Dim textos As New DataTable
+            Dim adaptador As New OleDbDataAdapter(comando)
+            adaptador.Fill(textos)
+            For Each texto As DataRow In textos.Rows
+                For Each control As Control In formulario.Controls.Find(CStr(texto("control")), True)
+                    control.Text = CStr(texto("texto"))
+                Next
+            Next
+        End Sub
+    End Class
+End Namespace
