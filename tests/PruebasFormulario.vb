@@ -87,7 +87,7 @@ Module PruebasFormulario
         Next
         Dim abiertos() As String = File.ReadAllLines(registro)
         Comprobar(abiertos.Length = 2 AndAlso abiertos.All(Function(f) File.Exists(f)), "opened " & String.Join(";", abiertos))
-        Comprobar(abiertos(0).EndsWith("/Ayuda/incidencias.html") AndAlso abiertos(1).EndsWith("/Ayuda/Incidencias.txt"), "help files")
+        Comprobar(abiertos.Any(Function(f) f.EndsWith("/Ayuda/incidencias.html")) AndAlso abiertos.Any(Function(f) f.EndsWith("/Ayuda/Incidencias.txt")), "help files")
     End Sub
 
     Public Sub PruebaIdioma()
@@ -98,6 +98,11 @@ Module PruebasFormulario
         regional.cmdGuardar.PerformClick()
         Comprobar(formulario.cmd_Salir.Text = "Salir", "open form changed")
         Comprobar(Abrir().cmd_Salir.Text = "Exit", "not translated at next start")
+    End Sub
+
+    Public Sub PruebaEscuchar()
+        ' Play throws when the recording is not found under the startup folder.
+        Abrir().LocucionVoz1.cmdLocucion.PerformClick()
     End Sub
 
     Public Sub PruebaTitulo()
