@@ -4,10 +4,10 @@ Namespace Utilidades
     Public Class Idiomas
         Public Sub TraducirFormulario(conexion As OleDbConnection, formulario As Form)
             Dim conexionBD As New ConexionBD(conexion)
-            Dim idioma As DataTableReader = conexionBD.ConsultaBD_DataTableReader("SELECT idioma FROM configuracion")
-            If Not idioma.Read OrElse IsDBNull(idioma("idioma")) Then Exit Sub
+            Dim idioma As DataTableReader = conexionBD.ConsultaBD_DataTableReader(My.Resources.str4931)
+            If Not idioma.Read OrElse IsDBNull(idioma(My.Resources.str4986)) Then Exit Sub
             Dim comando As New OleDbCommand("SELECT control, texto FROM traducciones WHERE idioma = ? AND formulario = ?", conexion)
-            comando.Parameters.AddWithValue("idioma", idioma("idioma"))
+            comando.Parameters.AddWithValue("idioma", idioma(My.Resources.str4986))
             comando.Parameters.AddWithValue("formulario", formulario.Name)
             Dim textos As New DataTable
             Dim adaptador As New OleDbDataAdapter(comando)

@@ -15,11 +15,8 @@ Namespace Utilidades
         ''' The size saved for this machine, or the screen's working area when none is saved yet.
         ''' </summary>
         Public Sub ObtenerDimensiones(ByRef ancho As Double, ByRef alto As Double)
-            Dim comando As New OleDbCommand("SELECT ancho, alto FROM dimensiones WHERE disco = ? AND procesador = ?", _conexion)
-            comando.Parameters.AddWithValue("disco", _disco)
-            comando.Parameters.AddWithValue("procesador", _procesador)
             Dim datos As New DataTable
-            Dim adaptador As New OleDbDataAdapter(comando)
+            Dim adaptador As New OleDbDataAdapter(NuevoComando("SELECT ancho, alto FROM dimensiones WHERE disco = ? AND procesador = ?"))
             adaptador.Fill(datos)
             If datos.Rows.Count > 0 Then
                 ancho = CDbl(datos.Rows(0)("ancho"))
@@ -45,21 +42,22 @@ Namespace Utilidades
             If formulario.WindowState = FormWindowState.Normal Then formulario.Size = New Size(CInt(anchoNuevo), CInt(altoNuevo))
             formulario.ResumeLayout()
             If guardar Then
-                Dim comando As New OleDbCommand("UPDATE dimensiones SET ancho = ?, alto = ? WHERE disco = ? AND procesador = ?", _conexion)
-                comando.Parameters.AddWithValue("ancho", anchoNuevo)
-                comando.Parameters.AddWithValue("alto", altoNuevo)
-                comando.Parameters.AddWithValue("disco", _disco)
-                comando.Parameters.AddWithValue("procesador", _procesador)
-                If comando.ExecuteNonQuery = 0 Then
-                    comando = New OleDbCommand("INSERT INTO dimensiones (ancho, alto, disco, procesador) VALUES (?, ?, ?, ?)", _conexion)
-                    comando.Parameters.AddWithValue("ancho", anchoNuevo)
-                    comando.Parameters.AddWithValue("alto", altoNuevo)
-                    comando.Parameters.AddWithValue("disco", _disco)
-                    comando.Parameters.AddWithValue("procesador", _procesador)
-                    comando.ExecuteNonQuery()
+                If NuevoComando("UPDATE dimensiones SET ancho = ?, alto = ? WHERE disco = ? AND procesador = ?", anchoNuevo, altoNuevo).ExecuteNonQuery = 0 Then
+                    NuevoComando("INSERT INTO dimensiones (ancho, alto, disco, procesador) VALUES (?, ?, ?, ?)", anchoNuevo, altoNuevo).ExecuteNonQuery()
                 End If
             End If
         End Sub
+
+        ' A command on this machine's row: the values given go before disco and procesador.
+        Private Function NuevoComando(sql As String, ParamArray delante() As Object) As OleDbCommand
+            Dim comando As New OleDbCommand(sql, _conexion)
+            For Each valor As Object In delante
+                comando.Parameters.AddWithValue("valor", valor)
+            Next
+            comando.Parameters.AddWithValue("disco", _disco)
+            comando.Parameters.AddWithValue("procesador", _procesador)
+            Return comando
+        End Function
 
         ' The children go first, while their parent still has its old font: a child whose font is
         ' only inherited is scaled once, through its own font.
