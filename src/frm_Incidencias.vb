@@ -16,6 +16,7 @@ Public Class frm_Incidencias
     Dim _BaseDatos As String
     Dim _disco As String, _Procesador As String
     Dim _anchoForm As Double, _altoForm As Double
+    Dim _maximizado As Boolean
     Private _idiomaTrad As String
     Dim _rutaPrograma As String
     Dim _Idiomas As Utilidades.Idiomas
@@ -47,13 +48,11 @@ Public Class frm_Incidencias
         _idiomaTrad = idiomaTrad
         _rutaPrograma = _disco & _Procesador
         _BaseDatos = obtenerNombreBD()
-        ' This runs before the marker check below, so the date written by rellenarRangoFechas is
-        ' always formatted with the initial str4893 pattern.
-        lanzarPrincipal()
         If LCase(_conexionBD._conexion.ConnectionString).Contains(My.Resources.str625) Or LCase(_conexionBD._conexion.ConnectionString).Contains(My.Resources.str634) Then
             _bdmysql = False
             _formatofecha = My.Resources.str4914
         End If
+        lanzarPrincipal()
     End Sub
 
     'constructor sin parámetros para poder probar el formulario en testPrograma
@@ -75,11 +74,11 @@ Public Class frm_Incidencias
         ' the default str356, and with it TraducirControles skips translation.
         If idioma.Read Then _idiomaTrad = IIf(IsDBNull(idioma.Item(My.Resources.str4986)), My.Resources.str356, idioma.Item(My.Resources.str4986))
 
-        lanzarPrincipal()
         If LCase(_conexionBD._conexion.ConnectionString).Contains(My.Resources.str625) Or LCase(_conexionBD._conexion.ConnectionString).Contains(My.Resources.str634) Then
             _bdmysql = False
             _formatofecha = My.Resources.str4914
         End If
+        lanzarPrincipal()
     End Sub
 #Region "constructor mdiparent"
     ''' <summary>
@@ -223,9 +222,10 @@ Public Class frm_Incidencias
         _altoForm = Me.Height
     End Sub
     Private Sub frm_Incidencias_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        ' Maximising does not raise ResizeBegin/ResizeEnd, so the same scaling is repeated here,
-        ' and only for the maximised state.
-        If Me.WindowState = FormWindowState.Maximized Then
+        ' Maximising and restoring do not raise ResizeBegin/ResizeEnd, so the same scaling is
+        ' repeated here, for the maximised state and for the return from it.
+        If Me.WindowState = FormWindowState.Maximized Or (_maximizado And Me.WindowState = FormWindowState.Normal) Then
+            _maximizado = (Me.WindowState = FormWindowState.Maximized)
             Dim altoActual As Double = Me.Width
             Dim anchoActual As Double = Me.Height
             Me.Width = _anchoForm

@@ -123,6 +123,12 @@ Module PruebasFormulario
         segunda.Show()
         segunda.Close()
         Comprobar(frm_Incidencias.Instance(conexion, "DISCO1", "CPU1", tamaño, "Español") IsNot segunda, "closing kept the form")
+        ' Over an Access connection the form writes its date with the Access pattern.
+        Dim access = Activator.CreateInstance(conexion.GetType, "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "/Incidencias.db")
+        access.Open()
+        Dim sobreAccess As New frm_Incidencias(access, "DISCO1", "CPU1", New Utilidades.Redimensionar(access, "DISCO1", "CPU1"), "Español")
+        Dim escrita As String = Consultar("SELECT fecha_hasta || '' FROM configuracion")
+        Comprobar(escrita = Format(Date.Now.AddYears(1), "MM/dd/yyyy"), "Access date " & escrita)
     End Sub
 
     Public Sub PruebaArrastrarTamaño()
