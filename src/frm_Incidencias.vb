@@ -263,7 +263,7 @@ Public Class frm_Incidencias
     Private Sub fr_Zoom4_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom4.MouseLeave
         LblInfo_Zoom4.Visible = False
     End Sub
-    Private Sub fr_Botonneutro_MouseMove(sender As Object, e As EventArgs) Handles fr_Zoom4.Click
+    Private Sub fr_Zoom4_Click(sender As Object, e As EventArgs) Handles fr_Zoom4.Click
     End Sub
     Private Sub Bandera_MouseMove(sender As Object, e As MouseEventArgs) Handles Bandera.MouseMove
         lblInfo_bandera.Visible = True
@@ -277,7 +277,7 @@ Public Class frm_Incidencias
         _colorear.AumentarIndicecol()
         _colorear.ColorearFormulario(Me)
     End Sub
-    Private Sub lbIdiomas_DoubleClick(sender As Object, e As EventArgs) Handles fr_Zoom3.Click
+    Private Sub fr_Zoom3_Click(sender As Object, e As EventArgs) Handles fr_Zoom3.Click
     End Sub
     ''' <summary>
     ''' Runs once per enabling, because it turns itself off. It shrinks Frame4 to end 5 pixels above
