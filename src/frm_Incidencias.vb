@@ -213,11 +213,11 @@ Public Class frm_Incidencias
 
         ' The form is put back to its pre-drag size before CambiarTamaño is called with the old
         ' and the dragged dimensions. The result then becomes the new baseline.
-        Dim altoActual As Double = Me.Width
-        Dim anchoActual As Double = Me.Height
+        Dim anchoActual As Double = Me.Width
+        Dim altoActual As Double = Me.Height
         Me.Width = _anchoForm
         Me.Height = _altoForm
-        Me._redimensionar.CambiarTamaño(Me, _anchoForm, _altoForm, altoActual, anchoActual, False)
+        Me._redimensionar.CambiarTamaño(Me, _anchoForm, _altoForm, anchoActual, altoActual, False)
         _anchoForm = Me.Width
         _altoForm = Me.Height
     End Sub
@@ -226,11 +226,11 @@ Public Class frm_Incidencias
         ' repeated here, for the maximised state and for the return from it.
         If Me.WindowState = FormWindowState.Maximized Or (_maximizado And Me.WindowState = FormWindowState.Normal) Then
             _maximizado = (Me.WindowState = FormWindowState.Maximized)
-            Dim altoActual As Double = Me.Width
-            Dim anchoActual As Double = Me.Height
+            Dim anchoActual As Double = Me.Width
+            Dim altoActual As Double = Me.Height
             Me.Width = _anchoForm
             Me.Height = _altoForm
-            Me._redimensionar.CambiarTamaño(Me, _anchoForm, _altoForm, altoActual, anchoActual, False)
+            Me._redimensionar.CambiarTamaño(Me, _anchoForm, _altoForm, anchoActual, altoActual, False)
             _anchoForm = Me.Width
             _altoForm = Me.Height
         End If
