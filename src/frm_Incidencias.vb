@@ -148,10 +148,7 @@ Public Class frm_Incidencias
     ''' Only builds the report connection from the startup-folder file; it does not open it.
     ''' </summary>
     Public Sub AbroConexionInformes()
-        Dim BaseDatos As String, cad As String
-        BaseDatos = My.Resources.str149 & Application.StartupPath & My.Resources.str242
-        cad = BaseDatos
-        Me._conexionInformes = New OleDbConnection(cad)
+        Me._conexionInformes = New OleDbConnection(My.Resources.str149 & Application.StartupPath & My.Resources.str242)
     End Sub
 #Region "codigo a eliminar"
     ''' <summary>
