@@ -32,11 +32,7 @@ Namespace ConfRegional
 
         Private Sub cmdGuardar_Click(sender As Object, e As EventArgs) Handles cmdGuardar.Click
             If lstIdiomas.SelectedItem Is Nothing Then Exit Sub
-            Dim comando As New OleDbCommand("UPDATE configuracion SET idioma = ? WHERE disco = ? AND procesador = ?", _conexion)
-            comando.Parameters.AddWithValue("idioma", lstIdiomas.SelectedItem)
-            comando.Parameters.AddWithValue("disco", _disco)
-            comando.Parameters.AddWithValue("procesador", _Procesador)
-            comando.ExecuteNonQuery()
+            Utilidades.ConexionBD.NuevoComando(_conexion, "UPDATE configuracion SET idioma = ? WHERE disco = ? AND procesador = ?", lstIdiomas.SelectedItem, _disco, _Procesador).ExecuteNonQuery()
             Me.Close()
         End Sub
     End Class

@@ -19,7 +19,7 @@ Namespace Utilidades
             _procesador = proc
             _clave = clave
             Dim datos As New DataTable
-            Dim adaptador As New OleDbDataAdapter(NuevoComando("SELECT indice FROM colores WHERE disco = ? AND procesador = ? AND clave = ?"))
+            Dim adaptador As New OleDbDataAdapter(ConexionBD.NuevoComando(_conexion, "SELECT indice FROM colores WHERE disco = ? AND procesador = ? AND clave = ?", _disco, _procesador, _clave))
             adaptador.Fill(datos)
             If datos.Rows.Count > 0 Then _indice = CInt(datos.Rows(0)("indice")) Mod _paletas.Length
         End Sub
@@ -42,19 +42,8 @@ Namespace Utilidades
         ''' </summary>
         Public Sub AumentarIndicecol()
             _indice = (_indice + 1) Mod _paletas.Length
-            Dim comando As OleDbCommand = NuevoComando("UPDATE colores SET indice = ? WHERE disco = ? AND procesador = ? AND clave = ?", _indice)
-            If comando.ExecuteNonQuery = 0 Then NuevoComando("INSERT INTO colores (indice, disco, procesador, clave) VALUES (?, ?, ?, ?)", _indice).ExecuteNonQuery()
+            Dim comando As OleDbCommand = ConexionBD.NuevoComando(_conexion, "UPDATE colores SET indice = ? WHERE disco = ? AND procesador = ? AND clave = ?", _indice, _disco, _procesador, _clave)
+            If comando.ExecuteNonQuery = 0 Then ConexionBD.NuevoComando(_conexion, "INSERT INTO colores (indice, disco, procesador, clave) VALUES (?, ?, ?, ?)", _indice, _disco, _procesador, _clave).ExecuteNonQuery()
         End Sub
-
-        Private Function NuevoComando(sql As String, ParamArray delante() As Object) As OleDbCommand
-            Dim comando As New OleDbCommand(sql, _conexion)
-            For Each valor As Object In delante
-                comando.Parameters.AddWithValue("indice", valor)
-            Next
-            comando.Parameters.AddWithValue("disco", _disco)
-            comando.Parameters.AddWithValue("procesador", _procesador)
-            comando.Parameters.AddWithValue("clave", _clave)
-            Return comando
-        End Function
     End Class
 End Namespace

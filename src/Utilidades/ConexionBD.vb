@@ -28,6 +28,17 @@ Namespace Utilidades
             Return ConsultaBD_DataTable(sql).CreateDataReader
         End Function
 
+        ''' <summary>
+        ''' A command whose ? marks take the values given, in their order.
+        ''' </summary>
+        Public Shared Function NuevoComando(conexion As OleDbConnection, sql As String, ParamArray valores() As Object) As OleDbCommand
+            Dim comando As New OleDbCommand(sql, conexion)
+            For Each valor As Object In valores
+                comando.Parameters.AddWithValue("valor", valor)
+            Next
+            Return comando
+        End Function
+
         Public Function GrabacionBD(sql As String) As Integer
             Dim comando As New OleDbCommand(sql, _conexion)
             Return comando.ExecuteNonQuery

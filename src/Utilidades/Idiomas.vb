@@ -6,9 +6,7 @@ Namespace Utilidades
             Dim conexionBD As New ConexionBD(conexion)
             Dim idioma As DataTableReader = conexionBD.ConsultaBD_DataTableReader(My.Resources.str4931)
             If Not idioma.Read OrElse IsDBNull(idioma(My.Resources.str4986)) Then Exit Sub
-            Dim comando As New OleDbCommand("SELECT control, texto FROM traducciones WHERE idioma = ? AND formulario = ?", conexion)
-            comando.Parameters.AddWithValue("idioma", idioma(My.Resources.str4986))
-            comando.Parameters.AddWithValue("formulario", formulario.Name)
+            Dim comando As OleDbCommand = ConexionBD.NuevoComando(conexion, "SELECT control, texto FROM traducciones WHERE idioma = ? AND formulario = ?", idioma(My.Resources.str4986), formulario.Name)
             Dim textos As New DataTable
             Dim adaptador As New OleDbDataAdapter(comando)
             adaptador.Fill(textos)

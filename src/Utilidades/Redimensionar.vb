@@ -16,7 +16,7 @@ Namespace Utilidades
         ''' </summary>
         Public Sub ObtenerDimensiones(ByRef ancho As Double, ByRef alto As Double)
             Dim datos As New DataTable
-            Dim adaptador As New OleDbDataAdapter(NuevoComando("SELECT ancho, alto FROM dimensiones WHERE disco = ? AND procesador = ?"))
+            Dim adaptador As New OleDbDataAdapter(ConexionBD.NuevoComando(_conexion, "SELECT ancho, alto FROM dimensiones WHERE disco = ? AND procesador = ?", _disco, _procesador))
             adaptador.Fill(datos)
             If datos.Rows.Count > 0 Then
                 ancho = CDbl(datos.Rows(0)("ancho"))
@@ -42,22 +42,11 @@ Namespace Utilidades
             If formulario.WindowState = FormWindowState.Normal Then formulario.Size = New Size(CInt(anchoNuevo), CInt(altoNuevo))
             formulario.ResumeLayout()
             If guardar Then
-                If NuevoComando("UPDATE dimensiones SET ancho = ?, alto = ? WHERE disco = ? AND procesador = ?", anchoNuevo, altoNuevo).ExecuteNonQuery = 0 Then
-                    NuevoComando("INSERT INTO dimensiones (ancho, alto, disco, procesador) VALUES (?, ?, ?, ?)", anchoNuevo, altoNuevo).ExecuteNonQuery()
+                If ConexionBD.NuevoComando(_conexion, "UPDATE dimensiones SET ancho = ?, alto = ? WHERE disco = ? AND procesador = ?", anchoNuevo, altoNuevo, _disco, _procesador).ExecuteNonQuery = 0 Then
+                    ConexionBD.NuevoComando(_conexion, "INSERT INTO dimensiones (ancho, alto, disco, procesador) VALUES (?, ?, ?, ?)", anchoNuevo, altoNuevo, _disco, _procesador).ExecuteNonQuery()
                 End If
             End If
         End Sub
-
-        ' A command on this machine's row: the values given go before disco and procesador.
-        Private Function NuevoComando(sql As String, ParamArray delante() As Object) As OleDbCommand
-            Dim comando As New OleDbCommand(sql, _conexion)
-            For Each valor As Object In delante
-                comando.Parameters.AddWithValue("valor", valor)
-            Next
-            comando.Parameters.AddWithValue("disco", _disco)
-            comando.Parameters.AddWithValue("procesador", _procesador)
-            Return comando
-        End Function
 
         ' The children go first, while their parent still has its old font: a child whose font is
         ' only inherited is scaled once, through its own font.
